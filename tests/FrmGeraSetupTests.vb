@@ -68,9 +68,12 @@ Public Class FrmGeraSetupTests
         Escolher(Pasta) ' choosing again must not list the .cab files twice
         Clicar(Janela.btnGerarArquivo)
         Assert.Equal({"Atenção"}, Fechadas)
+        Dim linhas = File.ReadAllLines(Path.Combine(Pasta, "Setup.ini"))
         Assert.Equal({"[CEAppManager]", "Version      = 1.0", "Component    = App", "",
-                      "[App]", "Description  = Estoque", "CabFiles     = Estoque_ARMV4.cab,Estoque_MIPS.cab"},
-                     File.ReadAllLines(Path.Combine(Pasta, "Setup.ini")))
+                      "[App]", "Description  = Estoque", linhas(6)}, linhas)
+        ' The folder lists its files in no set order.
+        Assert.Contains(linhas(6), {"CabFiles     = Estoque_ARMV4.cab,Estoque_MIPS.cab",
+                                    "CabFiles     = Estoque_MIPS.cab,Estoque_ARMV4.cab"})
         Assert.Equal("", Janela.txtArquivo.Text)
         Assert.Equal("", Janela.txtDescricao.Text)
     End Sub
