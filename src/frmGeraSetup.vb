@@ -51,7 +51,7 @@ Public Class frmGeraSetup
         Try
 
             If ValidaCampos() Then
-                Dim sw As New IO.StreamWriter(DirApp & "\Setup.ini", False)
+                Using sw As New IO.StreamWriter(DirApp & "\Setup.ini", False)
 
                 sw.WriteLine("[CEAppManager]")
                 sw.WriteLine("Version      = " & Me.txtVersao.Text)
@@ -64,7 +64,7 @@ Public Class frmGeraSetup
                 sw.WriteLine("CabFiles     = " & lstArqs.ToString.Substring(0, lstArqs.ToString.Length - 1))
 
 
-                sw.Close()
+                End Using
                 MsgBox("Arquivo Setup.ini gerado com sucesso no diretório da aplicação selecionada.", 64, "Atenção")
                 ' Clearing the path makes ValidaCampos fail until a folder is picked again.
                 Me.txtArquivo.Text = ""
