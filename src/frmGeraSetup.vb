@@ -65,7 +65,7 @@ Public Class frmGeraSetup
 
 
                 End Using
-                MsgBox("Arquivo Setup.ini gerado com sucesso no diretório da aplicação selecionada.", 64, "Atenção")
+                MsgBox("Arquivo Setup.ini gerado com sucesso no diretório da aplicação selecionada.", MsgBoxStyle.Information, "Atenção")
                 ' Clearing the path makes ValidaCampos fail until a folder is picked again.
                 Me.txtArquivo.Text = ""
                 Me.txtDescricao.Text = ""
@@ -84,14 +84,14 @@ Public Class frmGeraSetup
         'Verifica Path
         If Me.txtArquivo.Text.Trim = "" Then
 
-            MsgBox("Você deve selecionar um diretório que contenha os arquivos de instalação (.CAB) para cada versão de processador.", 48, "Erro")
+            MsgBox("Você deve selecionar um diretório que contenha os arquivos de instalação (.CAB) para cada versão de processador.", MsgBoxStyle.Exclamation, "Erro")
 
             Return False
 
         Else
             ' An empty description means no .cab file was found in the folder.
             If Me.txtDescricao.Text = "" Then
-                MsgBox("Verifique se o diretório selecionado contém arquivos .CAB validos.", 48, "Erro")
+                MsgBox("Verifique se o diretório selecionado contém arquivos .CAB validos.", MsgBoxStyle.Exclamation, "Erro")
                 Return False
             End If
         End If
